@@ -1,0 +1,53 @@
+Module MainModule
+
+    Private Result As String, cmd As Object
+
+    Public Sub Main()
+        Console.Title = "stdout: Poseidon Tools purge"
+        Dim args As String() = System.Environment.GetCommandLineArgs()
+        Dim force As Boolean = False, keepSettings As Boolean = False
+
+        ' GetCommandLineArgs lists the executable path first, so it is echoed too; flags match
+        ' only exact, case-sensitive arguments.
+        For Each item As String In args
+            If item = "forced" Then force = True
+            If item = "keepSettings" Then keepSettings = True
+            Console.WriteLine(item)
+        Next
+
+        If Not poseidon.main.mandatory() Then
+            Exit Sub
+        End If
+
+        Console.Beep()
+
+        If force Then
+            Result = 1
+        Else
+            Console.WriteLine("waiting for user answer...")
+            Result = MsgBox("Are you sure to presets all data from Poseidon?", vbOKCancel, "Reset Poseidon")
+        End If
+
+        ' MsgBox returns 1 for OK, the value the forced path stores, so both reach the reset;
+        ' Cancel exits.
+        If Result = 1 Then
+            'format / reset
+            poseidon.main.killPoseidon
+            poseidon.env.functions.Sleep(10)
+            Console.WriteLine("Process...")
+            poseidon.main.purgeAll(False)
+            ' DeleteFile throws when the file is missing.
+            If My.Computer.FileSystem.FileExists(poseidon.env.vars.poseidonPath & "\install.lst") Then
+                My.Computer.FileSystem.DeleteFile(poseidon.env.vars.poseidonPath & "\install.lst")
+                Console.WriteLine("install.lst removed")
+            End If
+        Else
+            Exit Sub
+        End If
+
+        Console.Write("[OK]")
+        poseidon.main.runPoseidon()
+
+    End Sub
+
+End Module
