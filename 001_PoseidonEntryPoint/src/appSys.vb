@@ -19,6 +19,7 @@ Public Class appSys
         Else
             settings.dialogContent = content
         End If
+        settings.dialogType = type
         Dialog_debug.ShowDialog()
     End Sub
 

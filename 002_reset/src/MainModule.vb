@@ -35,7 +35,7 @@ Module MainModule
             poseidon.main.killPoseidon
             poseidon.env.functions.Sleep(10)
             Console.WriteLine("Process...")
-            poseidon.main.purgeAll(False)
+            poseidon.main.purgeAll(keepSettings)
             ' DeleteFile throws when the file is missing.
             If My.Computer.FileSystem.FileExists(poseidon.env.vars.poseidonPath & "\install.lst") Then
                 My.Computer.FileSystem.DeleteFile(poseidon.env.vars.poseidonPath & "\install.lst")

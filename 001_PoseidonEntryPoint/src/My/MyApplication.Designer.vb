@@ -19,5 +19,10 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.PoseidonEntryPoint.Dialog_debug
         End Sub
+        
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
+        Protected Overrides Sub OnCreateSplashScreen()
+            Me.SplashScreen = Global.PoseidonEntryPoint.Splash
+        End Sub
     End Class
 End Namespace
