@@ -7,7 +7,7 @@
 Public Class Install
     Implements IDisposable
 
-    Public ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "poseidon-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "Poseidon Tools " & Guid.NewGuid().ToString("N"))
     Private ReadOnly started As New List(Of Process)
 
     Public Sub New()

@@ -65,8 +65,7 @@ Public Class PoseidonTests
             Assert.False(File.Exists(inst.At("st2_bipte.args")))
             Call New bipte().preareAsSpecial("help")
             Install.WaitFor(Function() File.Exists(inst.At("st2_bipte.args")))
-            ' Mono drops the backslashes of the path when it splits the editor's command line.
-            Assert.Equal(inst.Dir & "DataPackagesPoseidonShortcuts.txt", File.ReadAllLines(inst.At("st2_bipte.args")).Single())
+            Assert.Equal(inst.Dir & "\Data\Packages\Poseidon\Shortcuts.txt", File.ReadAllLines(inst.At("st2_bipte.args")).Single())
             Environment.CurrentDirectory = folder
         End Using
     End Sub

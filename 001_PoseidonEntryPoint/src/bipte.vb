@@ -53,8 +53,8 @@ Public Class bipte
         End Select
         settings.logger.Info("Mode known: " & mode)
         settings.logger.Info("Run BIPTE")
-        ' The help file path becomes the whole argument string.
-        runAsNormal(bipteLink)
+        ' The quoted help file path becomes the whole argument string.
+        runAsNormal(Chr(34) + bipteLink + Chr(34))
     End Sub
 
     ''' <summary>

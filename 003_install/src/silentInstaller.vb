@@ -37,18 +37,26 @@ Public Class silentInstaller
 
             ' DeleteSubKeyTree throws on a missing key, so it runs only when OpenSubKey finds the
             ' key.
-            If Not My.Computer.Registry.ClassesRoot.OpenSubKey("Arma File", True) Is Nothing Then
-                My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Arma File")
-            End If
+            Using oldClass As Microsoft.Win32.RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("Arma File", True)
+                If Not oldClass Is Nothing Then
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Arma File")
+                End If
+            End Using
 
-            If Not My.Computer.Registry.ClassesRoot.OpenSubKey("BIStudio", True) Is Nothing Then
-                My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("BIStudio")
-            End If
+            Using oldClass As Microsoft.Win32.RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("BIStudio", True)
+                If Not oldClass Is Nothing Then
+                    My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("BIStudio")
+                End If
+            End Using
 
             ' CreateSubKey builds the whole path or opens it if present. The value is the exe
             ' path, a space, a quoted "%l", and a trailing space.
-            My.Computer.Registry.ClassesRoot().CreateSubKey("BI Text Script\shell\open\command").SetValue("", poseidon_exe + ChrW(32) + Chr(34) + "%l" + Chr(34) + ChrW(32), Microsoft.Win32.RegistryValueKind.String)
-            My.Computer.Registry.ClassesRoot().CreateSubKey("BI Text Config\shell\open\command").SetValue("", poseidon_exe + ChrW(32) + Chr(34) + "%l" + Chr(34) + ChrW(32), Microsoft.Win32.RegistryValueKind.String)
+            Using command As Microsoft.Win32.RegistryKey = My.Computer.Registry.ClassesRoot().CreateSubKey("BI Text Script\shell\open\command")
+                command.SetValue("", poseidon_exe + ChrW(32) + Chr(34) + "%l" + Chr(34) + ChrW(32), Microsoft.Win32.RegistryValueKind.String)
+            End Using
+            Using command As Microsoft.Win32.RegistryKey = My.Computer.Registry.ClassesRoot().CreateSubKey("BI Text Config\shell\open\command")
+                command.SetValue("", poseidon_exe + ChrW(32) + Chr(34) + "%l" + Chr(34) + ChrW(32), Microsoft.Win32.RegistryValueKind.String)
+            End Using
 
             Dim ct As New List(Of Object)
             Dim objToSearch As Object()

@@ -42,7 +42,9 @@ Public Module main
         If fileType.Checked Then
             Dim extension As String = fileType.Name
             Dim fileClass As String = If(extension = "sqf" Or extension = "sqs" Or extension = "bio2s", "BI Text Script", "BI Text Config")
-            Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("." & extension).SetValue("", fileClass)
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("." & extension)
+                key.SetValue("", fileClass)
+            End Using
         End If
     End Sub
 
