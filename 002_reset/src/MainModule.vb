@@ -1,6 +1,6 @@
 Module MainModule
 
-    Private Result As String, cmd As Object
+    Private Result As MsgBoxResult
 
     Public Sub Main()
         Console.Title = "stdout: Poseidon Tools purge"
@@ -22,15 +22,14 @@ Module MainModule
         Console.Beep()
 
         If force Then
-            Result = 1
+            Result = MsgBoxResult.Ok
         Else
             Console.WriteLine("waiting for user answer...")
             Result = MsgBox("Are you sure to presets all data from Poseidon?", vbOKCancel, "Reset Poseidon")
         End If
 
-        ' MsgBox returns 1 for OK, the value the forced path stores, so both reach the reset;
-        ' Cancel exits.
-        If Result = 1 Then
+        ' The forced path stores OK, as MsgBox returns it, so both reach the reset; Cancel exits.
+        If Result = MsgBoxResult.Ok Then
             'format / reset
             poseidon.main.killPoseidon
             poseidon.env.functions.Sleep(10)
