@@ -5,7 +5,6 @@ Public Class silentInstaller
         poseidon.diag.Load()
 
         Dim poseidon_exe As String = poseidon.env.vars.poseidonExePath
-        Dim poseidon_path As String = poseidon.env.vars.poseidonPath
 
         With main
             .Hide()
@@ -59,7 +58,6 @@ Public Class silentInstaller
             End Using
 
             Dim ct As New List(Of Object)
-            Dim objToSearch As Object()
             ct.Add(.sqm)
             ct.Add(.sqf)
             ct.Add(.sqs)
@@ -71,9 +69,8 @@ Public Class silentInstaller
             ct.Add(.xml)
             ct.Add(.rpt)
             ct.Add(.bio2s)
-            objToSearch = ct.ToArray
 
-            For Each itm As Object In objToSearch
+            For Each itm As Object In ct
                 _assocFileType(itm)
             Next
 
@@ -85,9 +82,7 @@ Public Class silentInstaller
     End Sub 'run
 
     Public Shared Sub _assocFileType(ByVal fileType As Object)
-        With main
-            poseidon.main.makeFileAssoc(fileType)
-        End With
+        poseidon.main.makeFileAssoc(fileType)
     End Sub '_assocFileType
 
 End Class 'silentInstaller
