@@ -1,5 +1,5 @@
 ''' <summary>
-''' install.exe (003_install) on poseidon.dll: I1 of JOBS.md.
+''' install.exe (003_install) on poseidon.dll.
 ''' </summary>
 Public Class InstallTests
 

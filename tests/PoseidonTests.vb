@@ -1,5 +1,5 @@
 ''' <summary>
-''' poseidon.exe (001_PoseidonEntryPoint): P1 to P11 of JOBS.md.
+''' poseidon.exe (001_PoseidonEntryPoint).
 ''' </summary>
 Public Class PoseidonTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' restoreDefault.exe (002_reset) on poseidon.dll: R1 to R4 of JOBS.md.
+''' restoreDefault.exe (002_reset) on poseidon.dll.
 ''' </summary>
 Public Class ResetTests
 
